@@ -369,6 +369,85 @@ Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Draws the report: operator, device under test, comment and result values on the first page,
+    ''' then the included graphs from CurrentPosition on, as many as fit below; a page holds at least one.
+    ''' </summary>
+    Private Sub RPT_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Dim ReportFont As New Font("Arial", 10)
+        Dim LineHeight As Single = ReportFont.GetHeight(e.Graphics)
+        Dim X As Single = e.MarginBounds.Left
+        Dim Y As Single = e.MarginBounds.Top
+        Dim Column As Single = CSng(e.MarginBounds.Width / 3)
+        Dim Index As Integer
+        Dim Digits As Byte
+        Dim Width, Height As Single
+        Dim GraphPrinted As Boolean = False
+        If CurrentPosition = 0 Then
+            e.Graphics.DrawString(Label1.Text & ": " & TextBox1.Text, ReportFont, Brushes.Black, X, Y)
+            Y += 2 * LineHeight
+            e.Graphics.DrawString(GroupBox1.Text, ReportFont, Brushes.Black, X, Y)
+            Dim DeviceLabels() As Label = {Label2, Label3, Label4, Label5}
+            Dim DeviceTexts() As TextBox = {TextBox2, TextBox3, TextBox4, TextBox5}
+            For Index = 0 To DeviceLabels.Length - 1
+                Y += LineHeight
+                e.Graphics.DrawString(DeviceLabels(Index).Text & ": " & DeviceTexts(Index).Text, ReportFont, Brushes.Black, X + Column / 2, Y)
+            Next
+            Y += 2 * LineHeight
+            If CheckBox19.Checked Then
+                Dim CommentSize As SizeF = e.Graphics.MeasureString(TextBox6.Text, ReportFont, e.MarginBounds.Width)
+                e.Graphics.DrawString(TextBox6.Text, ReportFont, Brushes.Black, New RectangleF(X, Y, e.MarginBounds.Width, e.MarginBounds.Bottom - Y))
+                Y += CommentSize.Height + LineHeight
+            End If
+            'The result values: a row for each group with a channel ticked
+            Dim Ticked1() As Boolean = {CheckBox3.Checked, CheckBox6.Checked, CheckBox8.Checked, CheckBox10.Checked, CheckBox12.Checked}
+            Dim Ticked2() As Boolean = {CheckBox4.Checked, CheckBox5.Checked, CheckBox7.Checked, CheckBox9.Checked, False}
+            Dim Query1() As String = {"SENSe1:DATA1?", "SENSe2:DATA1?", "SENSe3:DATA1?", "SENSe4:DATA1?", "SENSe5:DATA?"}
+            Dim Query2() As String = {"SENSe1:DATA2?", "SENSe2:DATA2?", "SENSe3:DATA2?", "SENSe4:DATA2?", String.Empty}
+            Dim RowLabels() As CheckBox = {CheckBox14, CheckBox15, CheckBox16, CheckBox17, CheckBox18}
+            Dim RowNames() As TextBox = {TextBox10, TextBox11, TextBox12, TextBox13, TextBox14}
+            Dim Resolutions() As ComboBox = {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5}
+            If AnyTrue(Ticked1) Or AnyTrue(Ticked2) Then
+                If CheckBox11.Checked Then e.Graphics.DrawString(TextBox8.Text, ReportFont, Brushes.Black, X + Column, Y)
+                If CheckBox13.Checked Then e.Graphics.DrawString(TextBox9.Text, ReportFont, Brushes.Black, X + 2 * Column, Y)
+                For Index = 0 To Query1.Length - 1
+                    If Ticked1(Index) Or Ticked2(Index) Then
+                        Y += LineHeight
+                        Digits = CByte(Val(Resolutions(Index).Text)) 'The leading number of "5 d./0.001 dB"
+                        If RowLabels(Index).Checked Then e.Graphics.DrawString(RowNames(Index).Text, ReportFont, Brushes.Black, X, Y)
+                        If Ticked1(Index) Then e.Graphics.DrawString(Formatted(UPVQuery(Query1(Index)), Digits), ReportFont, Brushes.Black, X + Column, Y)
+                        If Ticked2(Index) Then e.Graphics.DrawString(Formatted(UPVQuery(Query2(Index)), Digits), ReportFont, Brushes.Black, X + 2 * Column, Y)
+                    End If
+                Next
+                Y += 2 * LineHeight
+            End If
+        End If
+        For Index = CurrentPosition To DisplayString.Length - 1
+            If IncludeGraph(Index) Then
+                Width = GraphWidth(Index)
+                Height = GraphHeight(Index)
+                If Width > e.MarginBounds.Width Then 'Scaled down to the margins, its ratio kept
+                    Height = Height * e.MarginBounds.Width / Width
+                    Width = e.MarginBounds.Width
+                End If
+                If GraphPrinted AndAlso Y + Height > e.MarginBounds.Bottom Then 'Goes on the next page
+                    CurrentPosition = Index
+                    e.HasMorePages = True
+                    Exit For
+                End If
+                Hardcopy = Image.FromFile("D:/UPV/HCOP" & Index.ToString("00") & ".bmp")
+                e.Graphics.DrawImage(Hardcopy, X, Y, Width, Height)
+                Hardcopy.Dispose() 'Releases the file, so that the next capture can delete it
+                If IncludeGraphLabel(Index) Then
+                    e.Graphics.DrawString(GraphLabelText(Index), ReportFont, Brushes.Black, X + LabelXPosition(Index), Y + LabelYPosition(Index))
+                End If
+                Y += Height + LineHeight
+                GraphPrinted = True
+            End If
+        Next
+        ReportFont.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Resetting here makes the next print job start again from position 0.
     ''' </summary>
     Private Sub RPT_EndPrint() Handles RPT.EndPrint
@@ -386,6 +465,8 @@ Public Class Form1
             IncludeGraphCheckBox.Enabled = True
             GraphLabelCheckBox.Enabled = True
             GraphLabelTextBox.Enabled = True
+            WidthNumericUpDown.Enabled = True
+            HeightNumericUpDown.Enabled = True
             XNumericUpDown.Enabled = True
             YNumericUpDown.Enabled = True
             ' Assigning these controls raises their changed handlers. Each handler compares with
