@@ -3,6 +3,7 @@ Public Class Form1
     Dim UPV As New UPx.Application 'UPv application
     Dim WithEvents RPT As New UPVReport 'a printing instance
     Dim Hardcopy As Image 'UPV Hardcopy
+    Dim Connected As Boolean 'Set when InitUPV reaches the firmware, cleared when the form closes the connection
     ''' <summary>
     ''' The order must match the GraphComboBox items and the per-graph arrays below: index 0 "SWE"
     ''' is "Sweep Graph1", and index 11 "BAR2" is "Bargraph2". Arrays declared with upper bound 11
@@ -44,7 +45,8 @@ Public Class Form1
 
     Private Sub UPVCommand(ByVal CommandString As String)
         'Writes a command into the UPV message que and checks for success
-        'if not an error message is shown and the application closes
+        'if not an error message is shown and the application closes; after that nothing more is sent
+        If Not Connected Then Exit Sub
         UPV.Write(CommandString)
         UPV.Write("Syst:Err?")
         Dim ErrMsg As String = UPV.Read
@@ -56,8 +58,9 @@ Public Class Form1
 
     Private Function UPVQuery(ByVal QueryString As String) As String
         'Writes a query into the UPV message que and check for success
-        'if not an error message is shown and the application closes
+        'if not an error message is shown and the application closes; after that nothing more is sent
         Dim Result As String
+        If Not Connected Then Return String.Empty
         ' The reply is read before Syst:Err? is sent, so each Read pairs with the Write just
         ' before it.
         UPV.Write(QueryString)
@@ -78,6 +81,7 @@ Public Class Form1
             UPV.InitTCP("localhost") 'Connect to the UPV instance
             ' &H4E20 is 20000.
             UPV.Timeout = &H4E20 'Set Timeout
+            Connected = True
         Catch ex As Exception
             MessageBox.Show("Connect to UPV firmware failed." & vbCrLf & "Please check whether firmware is running!", "UPV Sample Application", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Close()
@@ -157,6 +161,7 @@ Public Class Form1
         Dim Index As Byte
         Dim tmpString As String
         Dim ProfileFile As String
+        Dim tc As Long
         UPVCommand("HCOPy:SOURce GRAP")    'Only Graphs with all burdensome additions will appear in file.
         UPVCommand("HCOPy:DESTination FILE")    'You will have a file at the end, otherwise the world is rotting.
         UPVCommand("HCOPy:FILE:MODE OVERwrite") 'The easy way to cope with old files
@@ -189,9 +194,14 @@ Public Class Form1
                 UPVCommand("DISPlay:" & DisplayString(Index) & ":SHOW ON;*WAI") 'Ensure the graph is visible
                 Sleep(200) 'Give UPV time to do anything useful
                 UPVCommand("HCOP:IMM") 'Do Hardcopy
+                tc = Environment.TickCount
                 Do      'Wait until the file is written before proceeding, thus data should be in any case complete
                     Sleep(200)
-                Loop Until System.IO.File.Exists("D:/UPV/HCOP" & Index.ToString("00") & ".bmp")
+                Loop Until System.IO.File.Exists("D:/UPV/HCOP" & Index.ToString("00") & ".bmp") OrElse Not Connected OrElse Environment.TickCount >= tc + UPV.Timeout
+                If Connected AndAlso Not System.IO.File.Exists("D:/UPV/HCOP" & Index.ToString("00") & ".bmp") Then 'No file within the timeout fails like an analyzer error
+                    MessageBox.Show("UPV Error" & vbCrLf & "No hardcopy file D:/UPV/HCOP" & Index.ToString("00") & ".bmp", String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly)
+                    Close()
+                End If
                 UPVCommand("DISPlay:" & DisplayString(Index) & ":SHOW OFF") 'Hide this graph again
             End If
         Next
@@ -212,8 +222,8 @@ Public Class Form1
     ''' throws IndexOutOfRangeException. Subtracting just over 0.5 before CInt rounds turns the log
     ''' into its floor for most values: 12.3456 gives exponent 1 and mantissa 1, and 0.012345 gives
     ''' exponent -2. An exact power of ten lands one lower: 1000 gives exponent 2 and mantissa 10. A
-    ''' value of 0 makes Log10 negative infinity, and CInt then throws OverflowException. Log is set
-    ''' only for units starting with upper-case "DB".
+    ''' value of 0 keeps exponent 0, as Log10 of 0 is negative infinity. Log is set only for units
+    ''' starting with upper-case "DB".
     ''' </summary>
     Private Function Decompose(ByVal Instring As String) As Decomposed
         'This small routine will decompose a string into its Value, 
@@ -224,7 +234,7 @@ Public Class Form1
         'Split the string at the space character
         Decompose.Value = Val(StringArray(0))
         'Get the first element as value
-        Decompose.Exponent = CInt(Math.Log10(Math.Abs(Decompose.Value)) - 0.5000000000001)
+        If Decompose.Value <> 0 Then Decompose.Exponent = CInt(Math.Log10(Math.Abs(Decompose.Value)) - 0.5000000000001)
         'The cast to integer takes the blame
         Decompose.Mantissa = CInt(Decompose.Value / 10 ^ Decompose.Exponent)
         'CInt rounds the mantissa here
@@ -286,11 +296,13 @@ Public Class Form1
     'The usual form rubbish's funcy
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         InitUPV()
+        If Not Connected Then Exit Sub 'The firmware was not reached, and the form has closed
         ' This must run before the first UPVCommand. That routine reads only one error entry after
         ' its command, so a stale entry would be reported as a failure of the new command and
         ' would close the form.
         ClearErrorQueue()
         UPVCommand("SYSTem:DISPlay:SCPiupdate ON") 'To avoid problems with too damn clever function control
+        If Not Connected Then Exit Sub 'An analyzer error has closed the form
         ' Sent with Write rather than UPVCommand, so no error query follows. Any error it raises
         ' stays queued and is reported by the next UPVCommand.
         UPV.Write("*GTL") 'Go to local to be sure we won't get a GPIB error.
@@ -298,9 +310,11 @@ Public Class Form1
         CopyProfile()
     End Sub
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If Not Connected Then Exit Sub 'There is no connection to hand back
         UPVCommand("SYSTem:DISPlay:SCPiupdate OFF") 'turn of automatic protection control
         UPV.Write("*GTL") 'Release RT button lock
         UPV.Close() 'Bye
+        Connected = False
     End Sub
     ''' <summary>
     ''' Hardcopies are all written and *GTL sent before the window is restored and the dialog opens.
@@ -310,6 +324,7 @@ Public Class Form1
         WindowState = FormWindowState.Minimized 'We need some space for the dialogs
         Delay(500) 'Ensure the minimized state
         CollectHardcopies()
+        If Not Connected Then Exit Sub 'An analyzer error has closed the form
         UPV.Write("*GTL") 'Release RT button lock
         WindowState = FormWindowState.Normal 'Restore 
         RPT.PrintDialog()
@@ -327,6 +342,7 @@ Public Class Form1
             WindowState = FormWindowState.Minimized 'We need some space for the dialogs
             Delay(500) 'Ensure the minimized state
             CollectHardcopies()
+            If Not Connected Then Exit Sub 'An analyzer error has closed the form
             UPV.Write("*GTL") 'Release RT button lock
             WindowState = FormWindowState.Normal 'Restore 
             RPT.PrintPreview()
@@ -339,6 +355,7 @@ Public Class Form1
         WindowState = FormWindowState.Minimized 'We need some space for the dialogs
         Delay(500) 'Ensure the minimized state
         CollectHardcopies()
+        If Not Connected Then Exit Sub 'An analyzer error has closed the form
         UPV.Write("*GTL") 'Release RT button lock
         WindowState = FormWindowState.Normal 'Restore 
         RPT.Print()

@@ -28,6 +28,13 @@ Public Class Form1Tests
         Form.GraphLabelTextBox.Text = Label
     End Sub
 
+    Private Shared Function Answering() As Timer
+        'Closes each message box that the form shows
+        Dim Clock As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler Clock.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(Open) Open.Modal AndAlso Open.IsHandleCreated).ToList().ForEach(Sub(Open) Open.Close())
+        Return Clock
+    End Function
+
     <Fact>
     Public Sub StartConnectsToTheAnalyzer()
         Dim Form As Form1 = Shown()
@@ -35,6 +42,16 @@ Public Class Form1Tests
         Assert.Equal("ON", Query(Form, "SYSTem:DISPlay:SCPiupdate?"))
         Assert.StartsWith("0,", Query(Form, "Syst:Err?"))
         Form.Close()
+        'Without the firmware the form closes and sends nothing over the dead connection
+        Dim Settings As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UPV.txt")
+        System.IO.File.Move(Settings, Settings & ".off")
+        Try
+            Using Answering()
+                Assert.True(Shown().IsDisposed)
+            End Using
+        Finally
+            System.IO.File.Move(Settings & ".off", Settings)
+        End Try
     End Sub
 
     <Fact>
@@ -138,10 +155,26 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub AnAnalyzerErrorClosesTheWindowAndStopsThePrintout()
+        Dim Form As Form1 = Shown()
+        Include(Form, 5, 600, 450, "FFT")
+        Dim Controller As New PreviewPrintController
+        CType(GetType(Form1).GetProperty("RPT", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form), PrintDocument).PrintController = Controller
+        System.IO.File.Delete("D:/UPV/HCOP05.bmp")
+        Query(Form, "HCOPy:UNDEFined?") 'Leaves an error in the analyzer's queue
+        Using Answering()
+            Form.Button5.PerformClick()
+        End Using
+        Assert.True(Form.IsDisposed)
+        Assert.False(System.IO.File.Exists("D:/UPV/HCOP05.bmp"))
+        Assert.Equal("OFF", Query(Form, "SYSTem:DISPlay:SCPiupdate?"))
+    End Sub
+
+    <Fact>
     Public Sub FormattedRoundsToTheChosenResolution()
         Dim Form As New Form1
         Dim Formatted As MethodInfo = GetType(Form1).GetMethod("Formatted", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Dim Cases(,) As String = {{"12.3456 V", "12.346 V"}, {"0.77463 V", "0.77463 V"}, {"-3.14159 DBV", "-3.142 DBV"}, {"1234567 HZ", "1E6 HZ"}, {"9.9E+40 V", "- - -"}}
+        Dim Cases(,) As String = {{"12.3456 V", "12.346 V"}, {"0.77463 V", "0.77463 V"}, {"-3.14159 DBV", "-3.142 DBV"}, {"1234567 HZ", "1E6 HZ"}, {"9.9E+40 V", "- - -"}, {"0 V", "0 V"}}
         For Index As Integer = 0 To Cases.GetLength(0) - 1
             Assert.Equal(Cases(Index, 1), Formatted.Invoke(Form, New Object() {Cases(Index, 0), CByte(5)}))
         Next

@@ -5,17 +5,21 @@ Public Class Application
     Dim Settings As New Dictionary(Of String, String) 'Values by upper-case header
     Dim Replies As New Queue(Of String) 'Replies waiting for Read
     Dim Errors As New Queue(Of String) 'The error queue
+    Dim Connected As Boolean 'Whether InitTCP has reached the analyzer
 
     Public Property Timeout As Integer
 
     Public Sub InitTCP(ByVal Host As String)
         'Runs UPV.txt, one command a line; a missing file is the analyzer that can't be reached
-        For Each Line As String In System.IO.File.ReadAllLines(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UPV.txt"))
+        Dim Lines() As String = System.IO.File.ReadAllLines(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UPV.txt"))
+        Connected = True
+        For Each Line As String In Lines
             Write(Line)
         Next
     End Sub
 
     Public Sub Write(ByVal Command As String)
+        If Not Connected Then Throw New System.IO.IOException("Not connected to the analyzer")
         For Each Part As String In Command.Split(";"c)
             Part = Part.Trim()
             Dim Header As String = Part.Split(" "c)(0).ToUpper()
