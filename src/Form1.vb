@@ -38,7 +38,7 @@ Public Class Form1
         Dim Mantissa As Integer
         Dim Exponent As Integer
         Dim Unit As String
-        Dim [Log] As Boolean
+        Dim Log As Boolean
     End Structure
 
 #Region " UPV Specific code "
@@ -79,8 +79,7 @@ Public Class Form1
         'if unable to do so, the message is shown and the application closes
         Try
             UPV.InitTCP("localhost") 'Connect to the UPV instance
-            ' &H4E20 is 20000.
-            UPV.Timeout = &H4E20 'Set Timeout
+            UPV.Timeout = 20000 'Set Timeout
             Connected = True
         Catch ex As Exception
             MessageBox.Show("Connect to UPV firmware failed." & vbCrLf & "Please check whether firmware is running!", "UPV Sample Application", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -267,7 +266,7 @@ Public Class Form1
             'These are "pretty values in a logarithmic scale"
         ElseIf tmpDecomp.Exponent + 1 > NumberOfDigits Then
             'This is for values outside the desired resolution
-            tmpString = New String() {Math.Round(CDec(tmpDecomp.Mantissa), NumberOfDigits - 2).ToString, "E", CStr(tmpDecomp.Exponent), " ", tmpDecomp.Unit}
+            tmpString = New String() {Math.Round(tmpDecomp.Mantissa, NumberOfDigits - 2).ToString, "E", CStr(tmpDecomp.Exponent), " ", tmpDecomp.Unit}
             'Make a string of that value
             Formatted = String.Concat(tmpString)
             'Make a normalized string from the string array (to avoid the widespread concat problem)
