@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs of Printout through Form1 as the program shows it, against the analyzer's stand-in.
+''' What Printout does, through Form1 as the program shows it, against the analyzer's stand-in.
 ''' </summary>
 Public Class Form1Tests
     Private Shared Function Shown() As Form1
